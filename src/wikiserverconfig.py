@@ -1,0 +1,3 @@
+# Einstellungen des Wiki-Servers; WikiBrowser liest hostname und port.
+hostname = 'localhost'
+port = 8080
