@@ -17,7 +17,7 @@ Module config
             Return False
         End If
 
-        Dim fs As FileStream = New FileStream(konf, FileMode.Open)
+        Dim fs As FileStream = New FileStream(konf, FileMode.Open, FileAccess.Read)
         ' Encoding.Default reads the file in the system ANSI code page, not UTF-8.
         Dim sr As StreamReader = New StreamReader(fs, Encoding.Default)
 
@@ -47,6 +47,7 @@ Module config
             
             End If
         End While
+        sr.Close()
 
         ' Standardwerte
         If HttpPort = "" Then

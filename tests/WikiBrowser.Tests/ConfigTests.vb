@@ -16,6 +16,8 @@ Public Class ConfigTests
         ReadConfig("# port = 1" & vbLf & vbLf & "hostname = 'wiki.local'  # Rechner" & vbLf & "port = 9090 # HTTP" & vbLf)
         Assert.Equal("wiki.local", config.HttpInterface)
         Assert.Equal("9090", config.HttpPort)
+        ' The file is closed again, so it can be written anew.
+        File.WriteAllText("wikiserverconfig.py", "port = 9091" & vbLf)
     End Sub
 
     <Fact>
