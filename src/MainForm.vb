@@ -65,7 +65,7 @@ Public Class MainForm
         Try
             ' Any failure, such as no python process running, is swallowed so the form still
             ' closes.
-            Dim ProcPython As Process = Process.GetProcessesByName("python")(0)
+            Dim ProcPython As Process = pyProcess
             If (Process.GetProcessesByName("python").Length() > 0) Then
                 ProcPython.Kill()
             End If
@@ -98,13 +98,17 @@ Public Class MainForm
     End Sub
 
     Private Sub openProcessWindow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openProcessWindow.Click
-        If pyProcessShow = 0 Then
-            ShowWindow(pyProcess.MainWindowHandle, 1)
-            pyProcessShow = 1
-        Else
-            ShowWindow(pyProcess.MainWindowHandle, 0)
-            pyProcessShow = 0
-        End If
+        ' Without a server started by this program there is no console to show or hide.
+        Try
+            If pyProcessShow = 0 Then
+                ShowWindow(pyProcess.MainWindowHandle, 1)
+                pyProcessShow = 1
+            Else
+                ShowWindow(pyProcess.MainWindowHandle, 0)
+                pyProcessShow = 0
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub WebBrowser_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser.Navigated
@@ -113,7 +117,7 @@ Public Class MainForm
 
     Private Sub WebBrowser_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser.ProgressChanged
         ProgressBar.Maximum = e.MaximumProgress
-        ProgressBar.Value = e.CurrentProgress
+        ProgressBar.Value = Math.Min(Math.Max(e.CurrentProgress, 0), ProgressBar.Maximum)
     End Sub
 
     Private Sub WebBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser.DocumentCompleted
@@ -136,6 +140,7 @@ Public Class MainForm
         Try
             Dim listener As New System.Net.Sockets.TcpListener(ipAddress, config.HttpPort)
             listener.Start()
+            listener.Stop()
         Catch ex As System.Net.Sockets.SocketException
             ' A bind failure is taken to mean the server now holds the port, so polling moves to
             ' the background worker and this timer stops firing.
