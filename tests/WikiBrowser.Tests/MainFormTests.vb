@@ -1,12 +1,16 @@
 Public Class MainFormTests
 
+    Private Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
+
     ' Starts the form beside the stand-ins that the build laid into the test's output folder.
     <Fact>
     Public Sub StartLoadsFrontPageTogglesConsoleAndCloseStopsServer()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
+        Dim port As Integer = FreePort()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         File.WriteAllText("wikiserverconfig.py", "hostname = 'localhost'" & vbLf & "port = " & port & vbLf)
         Dim address As String = "http://localhost:" & port
@@ -52,10 +56,7 @@ Public Class MainFormTests
     ' While the server does not yet hold its port, each timer tick leaves the port free for it.
     <Fact>
     Public Sub OpenTimerLeavesPortFreeUntilServerBindsIt()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
+        Dim port As Integer = FreePort()
         config.HttpInterface = "127.0.0.1"
         config.HttpPort = port
         Dim form As New MainForm
