@@ -65,9 +65,8 @@ Public Class MainForm
         Try
             ' Any failure, such as no python process running, is swallowed so the form still
             ' closes.
-            Dim ProcPython As Process = pyProcess
             If (Process.GetProcessesByName("python").Length() > 0) Then
-                ProcPython.Kill()
+                pyProcess.Kill()
             End If
         Catch ex As Exception
         End Try
